@@ -1,0 +1,4 @@
+Partial Class AutoSetMainForm
+    Inherits System.Windows.Forms.Form
+
+End Class
