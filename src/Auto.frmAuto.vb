@@ -413,7 +413,7 @@ Partial Friend Class AutoForm
                 Case 1 'テストモード（単日）
                     Call AppProgramAdmin.LogCom.LogFileWrite("テストモード（単日）－開始")
                     'ラベル：自動モード
-                    Me._AutoModeJp = "テストモード（単日"
+                    Me._AutoModeJp = "テストモード（単日）"
                     Me._AutoModeEg = "TEST"
                     'タイマー無効化
                     Me.Timer1.Enabled = False

@@ -434,9 +434,9 @@ Partial Friend Class AutoForm
                                         If teiban1 <> teiban3 AndAlso teiban2 <> teiban3 Then
                                             If Mid(funaKengenTeiban, teiban3, 1) = "1" Then
                                                 n = BoatRaceInfo.Get3RTPos(teiban1, teiban2, teiban3)
-                                                ' Positions at or past the table's upper bound are
-                                                ' not used.
-                                                If n < UBound(oddsInfoSyosai) Then
+                                                ' Positions past the table's upper bound are not
+                                                ' used.
+                                                If n <= UBound(oddsInfoSyosai) Then
                                                     maxN += 1
                                                     If maxN = 1 Then
                                                         ReDim kaime(1)

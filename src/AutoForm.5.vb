@@ -98,7 +98,7 @@ Partial Friend Class AutoForm
                                 ' Each ticket's share of the total is proportional to its inverse
                                 ' adjusted odds, so any winning ticket returns about the same
                                 ' amount.
-                                w_TenkaiKin = w_ToshiKin * (1 / (pAutoKaime(w_Ind).choseimaeKonyuOdds * w_Bairitsu)) / w_OddsSum / 100 * 100
+                                w_TenkaiKin = Fix(w_ToshiKin * (1 / (pAutoKaime(w_Ind).choseimaeKonyuOdds * w_Bairitsu)) / w_OddsSum / 100) * 100
                             Else
                                 If w_ToshiKin Then
                                     w_TenkaiKin = 100
@@ -162,7 +162,7 @@ Partial Friend Class AutoForm
                         End If
                         For w_Ind = 1 To UBound(pAutoKaime)
                             If pAutoKaime(w_Ind).choseimaeKonyuOdds Then
-                                w_TenkaiKin = w_ToshiKin * (1 / pAutoKaime(w_Ind).choseimaeKonyuOdds) / w_OddsSum / 100 * 100
+                                w_TenkaiKin = Fix(w_ToshiKin * (1 / pAutoKaime(w_Ind).choseimaeKonyuOdds) / w_OddsSum / 100) * 100
                                 ' A ticket whose share comes out as 0 still gets 100.
                                 If w_TenkaiKin = 0 Then
                                     w_TenkaiKin = 100

@@ -698,4 +698,14 @@ Partial Friend Class AutoSetMainForm
         End Try
     End Sub
 
+    Private Sub cmdSet_Click(sender As Object, e As EventArgs) Handles cmdSet.Click
+        Call SaveReg()
+
+        Me.Close()
+    End Sub
+
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -1,5 +1,5 @@
 Imports AppProgramAdmin
-Imports AppProgramAdmin.TypeChangeCom
+Imports Kcommon.TypeChangeCom
 
 ''' <summary>
 ''' Reads one race's odds and placed bets from the local SQLite database. It builds 1-based arrays

@@ -209,7 +209,7 @@ Friend Class DataExportForm
               strWork = strWork & dt.Rows(i).Item("buhinkokan") & "$|"           '部品使用の有無
               strWork = strWork & dt.Rows(i).Item("shinnyu") & "$|"              '進入
               strWork = strWork & dt.Rows(i).Item("start") & "$|"                'スタートタイミング
-              strWork = strWork & dt.Rows(i).Item("shukaiTime")                  '取得した周回タイム
+              strWork = strWork & dt.Rows(i).Item("shukaiTime") & "$|"           '取得した周回タイム
               strWork = strWork & dt.Rows(i).Item("konsetsu11") & "$|"           '根拠11
               strWork = strWork & dt.Rows(i).Item("konsetsu12") & "$|"           '根拠12
               strWork = strWork & dt.Rows(i).Item("konsetsu21") & "$|"           '根拠21

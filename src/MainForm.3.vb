@@ -229,7 +229,7 @@ Partial Friend Class MainForm
                 ConF.Dispose()
                 ConF = Nothing
                 ' Lets pending window messages run after the dialog closes, before the next step.
-                DoEvents()
+                Application.DoEvents()
                 If KekkaD <> Windows.Forms.DialogResult.OK Then
                     Exit Sub
                 End If
@@ -274,7 +274,7 @@ Partial Friend Class MainForm
             Me.Visible = True
             FOB.Dispose()
             FOB = Nothing
-            DoEvents()
+            Application.DoEvents()
 
         Catch ex As Exception
             Exception_Shori(ex)
