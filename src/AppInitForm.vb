@@ -5,7 +5,11 @@ Friend Class AppInitForm
     Inherits System.Windows.Forms.Form
 
     Private Sub AppInitForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.ShowInTaskbar = False
+        Me.StartPosition = FormStartPosition.Manual
+        Me.Location = New Point(-10000, -10000)
+    End Sub
+
+    Private Sub AppInitForm_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Try
             DBManager.CheckCreateTable()
 
