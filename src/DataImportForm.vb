@@ -178,10 +178,10 @@ Friend Class DataImportForm
         Next
 
         Try
-            ' The arguments are an empty user name and password, a progress dialog shown, a 60000
+            ' The arguments are an empty user name and password, no progress dialog (Mono's throws), a 60000
             ' ms (60 s) timeout, and overwrite on. Any exception ends this month without throwing
             ' to the caller.
-            My.Computer.Network.DownloadFile(wURL, _DataPath & "\" & wArcFileName, "", "", True, 60000, True)
+            My.Computer.Network.DownloadFile(wURL, _DataPath & "\" & wArcFileName, "", "", False, 60000, True)
         Catch ex As Exception
             wError = ex
             MsgBoxTop(wArcFileName & Chr(13) & "データのダウンロードに失敗しました。" & Chr(13) & "インターネットへの接続を確認してください。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

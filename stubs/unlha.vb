@@ -7,7 +7,9 @@ Module unlha
     Public Sub LhaExtractArchive(pArchivePath As String, pDestDir As String)
         If Not IO.File.Exists(pArchivePath) Then Throw New Exception(pArchivePath & vbCr & "圧縮ファイルが存在しません。")
 
-        Dim psi As New ProcessStartInfo("lhasa", "-xfiw=""" & pDestDir & """ """ & pArchivePath & """") With {
+        ' MONO_IOMAP maps the caller's backslashes for the program's own file calls only, not for a command.
+        Dim psi As New ProcessStartInfo("lhasa", "-xfiw=""" & pDestDir.Replace("\"c, IO.Path.DirectorySeparatorChar) & """ """ &
+                                        pArchivePath.Replace("\"c, IO.Path.DirectorySeparatorChar) & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Dim wOutput, wErrors As String
         Dim wExitCode As Integer

@@ -7,9 +7,20 @@ Imports System.Reflection
 Friend Module TestEnv
 
     Private _Ready As Boolean
+    Private ReadOnly _Timers As New List(Of Timer)
 
-    ''' <summary>Points the program's database at a fresh folder and creates its tables.</summary>
+    ''' <summary>
+    ''' Points the program's database at a fresh folder and creates its tables; closes what an
+    ''' earlier test left open.
+    ''' </summary>
     Friend Sub Init()
+        For Each tm In _Timers
+            tm.Dispose()
+        Next
+        _Timers.Clear()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Dispose()
+        Next
         If Not _Ready Then
             DBManager.DataBasePath = IO.Path.Combine(IO.Path.GetTempPath(), "valtalio-test-" & Guid.NewGuid().ToString("N"))
             _Ready = True
@@ -23,6 +34,7 @@ Friend Module TestEnv
     ''' </summary>
     Friend Sub WhenOpen(Of T As Form)(handler As Action(Of T), Optional typeName As String = Nothing)
         Dim tm As New Timer With {.Interval = 50}
+        _Timers.Add(tm)
         AddHandler tm.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
