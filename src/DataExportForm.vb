@@ -292,8 +292,8 @@ Friend Class DataExportForm
       If My.Computer.FileSystem.DirectoryExists(_DataPath) = False Then
         MsgBoxTop("データフォルダがありません。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
       Else
-        ' Passing a folder path to Process.Start opens it in the Windows shell.
-        Process.Start(_DataPath)
+        ' Passing a folder path to WebNavigate1 opens it in the desktop shell.
+        WebCom.WebNavigate1(_DataPath)
       End If
 
     Catch ex As Exception

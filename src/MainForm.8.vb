@@ -80,7 +80,7 @@ Partial Friend Class MainForm
             If Not My.Computer.FileSystem.DirectoryExists(logDir) Then
                 MsgBoxTop("データフォルダがありません。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
             Else
-                Process.Start(logDir)
+                WebCom.WebNavigate1(logDir)
             End If
         Catch ex As Exception
             Exception_Shori(ex)

@@ -67,9 +67,9 @@ Friend Class NyukinAutoSetForm
                 Exit Sub
             End If
 
-            Call NyukinShori()
-
             Me.Close()
+
+            Call NyukinShori()
 
         Catch ex As System.Exception
             Call Exception_Shori(ex)

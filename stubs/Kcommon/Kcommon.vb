@@ -75,8 +75,9 @@ Namespace Global.Kcommon
     End Class
 
     Public Class WebCom
+        ' Mono cannot hand a URL or folder to the shell (Win32Exception); xdg-open is the desktop's opener.
         Public Sub WebNavigate1(pUrl As String)
-            Process.Start(pUrl)
+            Process.Start("xdg-open", """" & pUrl & """")
         End Sub
     End Class
 
