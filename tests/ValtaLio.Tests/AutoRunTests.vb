@@ -9,15 +9,18 @@ Public Class AutoRunTests
 
     Private Shared ReadOnly Reg As Kcommon.RegistryCom = AppProgramAdmin.RegistryCom
     Private Shared ReadOnly AutoSetKey As String = "Software\" & AppProgramAdmin.REG_COMPANY_KEY & "\" & AppProgramAdmin.REG_APP_KEY & "\" & AppProgramAdmin.REG_AUTOSET_COM_SUBKEY
+    ' The test modes run on the sample's first day moved to yesterday, whose races are all over on the real clock.
+    Private Shared ReadOnly Past As Date = Today.AddDays(-1)
+    Private Shared ReadOnly Day As String = Format(Past, "yyyyMMdd")
 
     ''' <summary>What the main screen and the settings screens store before 運転開始: the mode,
     ''' one venue with its races, a custom plan buying the two favourites to win at 1,000 yen each;
-    ''' and the sample days loaded as the main screen loads them.</summary>
-    Private Shared Sub Prepare(mode As String, kaijyo As String, races As String, ParamArray days As String())
+    ''' and the sample days moved to day1 (and day2) loaded as the main screen loads them.</summary>
+    Private Shared Sub Prepare(mode As String, kaijyo As String, races As String, day1 As String, Optional day2 As String = Nothing)
         TestEnv.Init()
-        For Each d In days
-            Load(d)
-        Next
+        TestEnv.SampleDays(day1, day2)
+        Load(day1)
+        If day2 IsNot Nothing Then Load(day2)
         Registry.CurrentUser.DeleteSubKeyTree(AutoSetKey, False)
         Reg.SaveCurrentUserRegistry(AppProgramAdmin.REG_AUTOSET_COM_SUBKEY, "AutoMode", mode)
         Reg.SaveCurrentUserRegistry(AppProgramAdmin.REG_AUTOSET_COM_SUBKEY, "Kaijyo" & kaijyo, "1")
@@ -33,10 +36,9 @@ Public Class AutoRunTests
         Assert.True(TestEnv.WaitFor(Function() t.IsCompleted))
     End Sub
 
-    ''' <summary>Leaves the settings and the sample day (odds, results, deadlines) as they were.</summary>
+    ''' <summary>Leaves the settings as they were.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Registry.CurrentUser.DeleteSubKeyTree(AutoSetKey, False)
-        Load("20261214")
     End Sub
 
     ''' <summary>A field of race r of venue k as the run holds it (r = 0: of the venue).</summary>
@@ -73,21 +75,21 @@ Public Class AutoRunTests
     <Fact>
     Public Sub SingleDayTestRunPlansBuysAndSettlesHitAndMiss()
         ' 徳山 races 2 (won by the favourite, 1.50) and 3 (won by an outsider).
-        Prepare("1", "18", "011000000000", "20261214")
-        Using f As New AutoForm("20261214", "20261214")
+        Prepare("1", "18", "011000000000", Day)
+        Using f As New AutoForm(Day, Day)
             f.Show()
             Assert.True(Ended(f))
-            Assert.EndsWith("テストモード（単日） （開催日：2026年12月14日）", f.Text)
+            Assert.EndsWith($"テストモード（単日） （開催日：{Past:yyyy年MM月dd日}）", f.Text)
             Assert.Equal({"0", "7", "4", "0"}, {Race(f, 18, 1, "status"), Race(f, 18, 2, "status"), Race(f, 18, 3, "status"), Race(f, 18, 4, "status")})
             Assert.Equal({2000L, 1500L, 2000L, 0L}, {Race(f, 18, 2, "konyuKin"), Race(f, 18, 2, "haraimodoshiKin"), Race(f, 18, 3, "konyuKin"), Race(f, 18, 3, "haraimodoshiKin")})
             Assert.Equal("4,000 円", f.ToolStriplblTotalToshiKin.Text)
             Assert.Equal("1,500 円", f.ToolStriplblTotalHaraimodoshi.Text)
             Assert.Equal("-2,500 円", f.ToolStriplblTotalShushi.Text)
             Assert.Equal("自動運転を終了しました", f.ToolStriplblMsg.Text)
-            Assert.Equal("4000/1500/-2500", Shushi("20261214"))
+            Assert.Equal("4000/1500/-2500", Shushi(Day))
             ' The bets the plan stored for race 2: the two favourites to win, 1,000 yen each.
             Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-                cmd.CommandText = "SELECT group_concat(kachishiki || ':' || kaime || ':' || CAST(toshikin AS INTEGER), ' ') FROM Kaime WHERE kaisaibi='20261214' AND kaijyoNo='18' AND raceNo='02'"
+                cmd.CommandText = "SELECT group_concat(kachishiki || ':' || kaime || ':' || CAST(toshikin AS INTEGER), ' ') FROM Kaime WHERE kaisaibi='" & Day & "' AND kaijyoNo='18' AND raceNo='02'"
                 Assert.Equal("1:1:1000 1:2:1000", cmd.ExecuteScalar())
             End Using
             ' What the grid paints in the race cells: a hit red, a miss black.
@@ -103,14 +105,16 @@ Public Class AutoRunTests
 
     <Fact>
     Public Sub PeriodTestRunMovesToTheNextDayAndEndsOnRequest()
-        Prepare("2", "18", "100000000000", "20261214", "20261215")
-        Using f As New AutoForm("20261214", "20261215")
+        ' The sample's second day moved to tomorrow, after today without races.
+        Dim last = Format(Past.AddDays(2), "yyyyMMdd")
+        Prepare("2", "18", "100000000000", Day, last)
+        Using f As New AutoForm(Day, last)
             f.Show()
-            ' The first day runs on the simulated clock; the second lies ahead of the real clock,
+            ' The first day runs on the simulated clock; the last lies ahead of the real clock,
             ' so the run waits there for its races.
-            Assert.True(TestEnv.WaitFor(Function() CStr(TestEnv.GetPrivate(f, "_Kaisaibi")) = "20261215", 60))
-            Assert.EndsWith("テストモード（期間） （開催日：2026年12月14日 ～ 2026年12月15日）", f.Text)
-            Assert.Equal("2000/1500/-500", Shushi("20261214"))
+            Assert.True(TestEnv.WaitFor(Function() CStr(TestEnv.GetPrivate(f, "_Kaisaibi")) = last, 60))
+            Assert.EndsWith($"テストモード（期間） （開催日：{Past:yyyy年MM月dd日} ～ {Past.AddDays(2):yyyy年MM月dd日}）", f.Text)
+            Assert.Equal("2000/1500/-500", Shushi(Day))
             Assert.Equal("1", Race(f, 18, 1, "status"))
             Assert.Equal("0840", Race(f, 18, 1, "denwaShimekiri"))
             ' 運転終了 asks first; No keeps the run, Yes ends it and records the day.
@@ -122,7 +126,7 @@ Public Class AutoRunTests
             TestEnv.AnswerMessageBox(DialogResult.Yes)
             f.ToolStripButtonClose.PerformClick()
             Assert.True(TestEnv.WaitFor(Function() f.IsDisposed, 30))
-            Assert.Equal("0/0/0", Shushi("20261215"))
+            Assert.Equal("0/0/0", Shushi(last))
             Assert.Equal("0", AppProgramAdmin.AutoRunningFlg)
         End Using
     End Sub
@@ -130,8 +134,8 @@ Public Class AutoRunTests
     <Fact>
     Public Sub GridPausesAndResumesAVenueShowsRaceTipsAndOpensRaceAnalysis()
         ' 徳山 races 1 and 2; race 1 is bought on the first pass, then the venue is paused.
-        Prepare("1", "18", "110000000000", "20261214")
-        Using f As New AutoForm("20261214", "20261214")
+        Prepare("1", "18", "110000000000", Day)
+        Using f As New AutoForm(Day, Day)
             f.Show()
             Assert.True(TestEnv.WaitFor(Function() CStr(Race(f, 18, 1, "status")) = "3"))
             Mouse(f, 18, 1, 10)
@@ -155,7 +159,7 @@ Public Class AutoRunTests
             Assert.True(TestEnv.WaitFor(Function() Application.OpenForms.OfType(Of RaceBunsekiForm).Any()))
             Dim rb = Application.OpenForms.OfType(Of RaceBunsekiForm).First()
             Assert.True(TestEnv.WaitFor(Function() rb.Text <> ""))
-            Assert.StartsWith("2026年12月14日 " & AppProgramAdmin.BoatRaceInfo.GetKaijyoName("18") & " 01R", rb.Text)
+            Assert.StartsWith($"{Past:yyyy年MM月dd日} " & AppProgramAdmin.BoatRaceInfo.GetKaijyoName("18") & " 01R", rb.Text)
             rb.Invoke(Sub() rb.Close())
             Assert.True(TestEnv.WaitFor(Function() rb.IsDisposed))
         End Using
@@ -163,11 +167,12 @@ Public Class AutoRunTests
 
     <Fact>
     Public Sub LiveRunBuysThroughTheBettingSiteAndMarksTheBets()
-        ' 住之江 race 5, its deadline moved three minutes ahead of the real clock; odds and
-        ' betting windows of five minutes, so the run buys at once.
-        Prepare("3", "12", "000010000000", "20261214")
+        ' 住之江 race 5, its deadline moved three minutes ahead of the real clock (on the sample's
+        ' first day moved to that day); odds and betting windows of five minutes, so the run buys at once.
+        Dim at = Now.AddMinutes(3), live = Format(at, "yyyyMMdd")
+        Prepare("3", "12", "000010000000", live)
         Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-            cmd.CommandText = "UPDATE RaceInfo SET denwaShimekiri='" & Now.AddMinutes(3).ToString("HHmm") & "' WHERE kaisaibi='20261214' AND kaijyoNo='12' AND raceNo='05'"
+            cmd.CommandText = "UPDATE RaceInfo SET denwaShimekiri='" & at.ToString("HHmm") & "' WHERE kaisaibi='" & live & "' AND kaijyoNo='12' AND raceNo='05'"
             cmd.ExecuteNonQuery()
         End Using
         Reg.SaveCurrentUserRegistry(AppProgramAdmin.REG_AUTOSET_CUSTOM_SUBKEY, "AutoOddsTime", "4")
@@ -180,14 +185,14 @@ Public Class AutoRunTests
         Dim bet = AppProgramAdmin.BoatRaceBet
         bet.NyukinShori(AppProgramAdmin.APP_TITLE, AppProgramAdmin.APP_NAME, login, Nothing, 10)
         Dim before = bet.ZandakaShori(AppProgramAdmin.APP_TITLE, AppProgramAdmin.APP_NAME, login, Nothing).konyuKin
-        Using f As New AutoForm("20261214", "20261214")
+        Using f As New AutoForm(live, live)
             f.Show()
             Assert.True(TestEnv.WaitFor(Function() CStr(Race(f, 12, 5, "status")) = "3", 60))
             Assert.Equal(2000L, Race(f, 12, 5, "konyuKin"))
             Dim kaime = CType(Race(f, 12, 5, "kaime"), BoatRaceCom.KaimeCom.KaimeStruct())
             Assert.Equal({"1", "1"}, kaime.Skip(1).Select(Function(x) x.tohyoFlg))
             Assert.Equal(before + 2000, bet.ZandakaShori(AppProgramAdmin.APP_TITLE, AppProgramAdmin.APP_NAME, login, Nothing).konyuKin)
-            Assert.EndsWith("実践モード （開催日：2026年12月14日）", f.Text)
+            Assert.EndsWith($"実践モード （開催日：{at:yyyy年MM月dd日}）", f.Text)
             TestEnv.AnswerMessageBox(DialogResult.Yes)
             f.ToolStripButtonClose.PerformClick()
             Assert.True(TestEnv.WaitFor(Function() f.IsDisposed, 30))

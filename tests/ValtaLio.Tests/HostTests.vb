@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Issue 6 (BoatRaceCom's host classes as the program uses them) and job 14, the balance screen.
 Public Class HostTests
     Implements IDisposable
@@ -7,31 +5,8 @@ Public Class HostTests
     ' A day of its own for the data-folder tests: its fan handbook periods are the sample's (2610, 2604).
     Private Const LoadDay As String = "20261220"
 
-    Private _Folder As String
-
-    ''' <summary>Points BoatRaceDataFolder at a new folder holding the sample data with day in place of 20261214.</summary>
-    Private Sub DataFolder(day As String)
-        _Folder = IO.Path.Combine(IO.Path.GetTempPath(), "valtalio-data-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(_Folder)
-        Dim sjis = Text.Encoding.GetEncoding(932)
-        For Each f In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
-            IO.File.WriteAllText(IO.Path.Combine(_Folder, IO.Path.GetFileName(f)), IO.File.ReadAllText(f, sjis).Replace("20261214", day), sjis)
-        Next
-        SetDataFolder(_Folder)
-    End Sub
-
-    ''' <summary>Changes the setting where Mono keeps it: AppSettings is rebuilt from the loaded configuration on each read.</summary>
-    Private Shared Sub SetDataFolder(dir As String)
-        Dim manager = Type.GetType("System.Configuration.ConfigurationManager, System.Configuration, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")
-        Dim configSystem = manager.GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim config As Object = configSystem.GetType().GetProperty("Configuration", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(configSystem)
-        config.AppSettings.Settings("BoatRaceDataFolder").Value = dir
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        SetDataFolder("data")
         ResetAutoSettings()
-        If _Folder IsNot Nothing Then IO.Directory.Delete(_Folder, True)
     End Sub
 
     Private Shared Sub Login(Optional anshoNo As String = "2222")
@@ -41,9 +16,8 @@ Public Class HostTests
     <Fact>
     Public Sub DayLoadFillsTheTablesFromTheDataFolder()
         TestEnv.Init()
-        DataFolder(LoadDay)
+        TestEnv.SampleDays(LoadDay)
         Sql("DELETE FROM FanTecho")
-        Sql("DELETE FROM KaisaiInfo WHERE kaisaibi=@p0", LoadDay)
         Using main As New MainForm(LoadDay)
             Wait(TestEnv.CallPrivate(main, "ConfirmData", LoadDay))
         End Using
@@ -60,7 +34,7 @@ Public Class HostTests
     <Fact>
     Public Sub GetSaishinStoresTheRacesOddsResultsAndExhibition()
         TestEnv.Init()
-        DataFolder(LoadDay)
+        TestEnv.SampleDays(LoadDay)
         Wait(GetData.BangumiDL(LoadDay))
         Using f As New AutoForm(LoadDay, LoadDay)
             Wait(f.GetSaishin(0, LoadDay, "02", "01"))
@@ -111,45 +85,41 @@ Public Class HostTests
     <Fact>
     Public Sub LiveRunBuysThePlannedBetsThroughTohyoShori()
         TestEnv.Init()
-        Dim today = Format(Now, "yyyyMMdd")
-        DataFolder(today)
-        Wait(GetData.BangumiDL(today))
-        ' Race 02/01 closes in two minutes.
-        Sql("UPDATE RaceInfo SET denwaShimekiri=@p1 WHERE kaisaibi=@p0 AND kaijyoNo='02' AND raceNo='01'", today, Format(Now.AddMinutes(2), "HHmm"))
+        ' Race 02/01 closes in two minutes, on the sample's first day moved to that day.
+        Dim at = Now.AddMinutes(2), day = Format(at, "yyyyMMdd")
+        TestEnv.SampleDays(day)
+        Wait(GetData.BangumiDL(day))
+        Sql("UPDATE RaceInfo SET denwaShimekiri=@p1 WHERE kaisaibi=@p0 AND kaijyoNo='02' AND raceNo='01'", day, Format(at, "HHmm"))
         ResetAutoSettings()
         Settings(REG_AUTOSET_COM_SUBKEY, "AutoMode", "3", "Kaijyo02", "1", "Kaijyo02Race", "100000000000")
         ' 単勝 1st and 2nd favourites (boats 1 and 2), 1,000 円 each.
         Settings(REG_AUTOSET_CUSTOM_SUBKEY, "NinkiKaime1", "1", "Kirisute4", "0", "Kirisute5", "0", "AutoShikinHaibun", "0", "AutoOddsTime", "4", "AutoTohyoTime", "4")
         Login()
-        Try
-            ' One pass of the live run (運転開始 → AutoForm → AutoShori).
-            Dim run = Function()
-                          Dim f = StartAuto(today)
-                          Wait(TestEnv.CallPrivate(f, "AutoShori"))
-                          Return f
-                      End Function
-            Using zandaka As New NyuShukkinZandakaForm
-                zandaka.Show()
-                zandaka.TabControl1.SelectedTab = zandaka.TabPage3
-                zandaka.cmdSeisan.PerformClick()
-                ' Settled, so nothing can be bought: the race is skipped with the site's message.
-                Using f = run()
-                    Assert.Equal("8", RaceState(f, 2, 1, "status"))
-                    Assert.Contains("購入残高が不足", RaceState(f, 2, 1, "msg"))
-                End Using
-                zandaka.TabControl1.SelectedTab = zandaka.TabPage2
-                zandaka.cboNmoney.SelectedIndex = 9     ' 10,000 円
-                zandaka.cmdNyukin.PerformClick()
-            End Using
+        ' One pass of the live run (運転開始 → AutoForm → AutoShori).
+        Dim run = Function()
+                      Dim f = StartAuto(day)
+                      Wait(TestEnv.CallPrivate(f, "AutoShori"))
+                      Return f
+                  End Function
+        Using zandaka As New NyuShukkinZandakaForm
+            zandaka.Show()
+            zandaka.TabControl1.SelectedTab = zandaka.TabPage3
+            zandaka.cmdSeisan.PerformClick()
+            ' Settled, so nothing can be bought: the race is skipped with the site's message.
             Using f = run()
-                Assert.Equal("3", RaceState(f, 2, 1, "status"))
-                Assert.Equal(2000L, RaceState(f, 2, 1, "konyuKin"))
-                Assert.Equal({"1 1000 1", "2 1000 1"}, DirectCast(RaceState(f, 2, 1, "kaime"), BoatRaceCom.KaimeCom.KaimeStruct()).Skip(1).Select(Function(k) $"{k.kaime} {k.konyuKin} {k.tohyoFlg}"))
-                Assert.Equal({"1 1000", "2 1000"}, DBAccess.GetKaime(today, "02", "01").Skip(1).Select(Function(k) $"{k.kaime} {k.konyuKin}"))
+                Assert.Equal("8", RaceState(f, 2, 1, "status"))
+                Assert.Contains("購入残高が不足", RaceState(f, 2, 1, "msg"))
             End Using
-        Finally
-            Wait(GetData.BangumiDL(today))  ' the day as the sample data has it
-        End Try
+            zandaka.TabControl1.SelectedTab = zandaka.TabPage2
+            zandaka.cboNmoney.SelectedIndex = 9     ' 10,000 円
+            zandaka.cmdNyukin.PerformClick()
+        End Using
+        Using f = run()
+            Assert.Equal("3", RaceState(f, 2, 1, "status"))
+            Assert.Equal(2000L, RaceState(f, 2, 1, "konyuKin"))
+            Assert.Equal({"1 1000 1", "2 1000 1"}, DirectCast(RaceState(f, 2, 1, "kaime"), BoatRaceCom.KaimeCom.KaimeStruct()).Skip(1).Select(Function(k) $"{k.kaime} {k.konyuKin} {k.tohyoFlg}"))
+            Assert.Equal({"1 1000", "2 1000"}, DBAccess.GetKaime(day, "02", "01").Skip(1).Select(Function(k) $"{k.kaime} {k.konyuKin}"))
+        End Using
     End Sub
 
 End Class

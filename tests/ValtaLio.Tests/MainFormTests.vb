@@ -3,13 +3,18 @@ Imports ValtaLio.Const_GalteNor
 ' The main screen (MainForm) on the sample day and its settings windows.
 Public Class MainFormTests
 
-    Private Shared ReadOnly Day As String = Format(Now, "yyyyMMdd")
+    ' The main screen opens on today: the sample's days are moved to today and tomorrow.
+    Private Shared ReadOnly Today As Date = Date.Today
+    Private Shared ReadOnly Day As String = Format(Today, "yyyyMMdd")
 
-    ''' <summary>Opens the main window as AppInitForm does behind the licence check, in テストモード（単日）, and waits for its first load.</summary>
-    Private Shared Function OpenMain() As MainForm
+    ''' <summary>Opens the main window as AppInitForm does behind the licence check, in テストモード（単日）, and waits for its first load
+    ''' (of what stored() stores first).</summary>
+    Private Shared Function OpenMain(Optional stored As Action = Nothing) As MainForm
         TestEnv.Init()
+        TestEnv.SampleDays(Day)
+        stored?.Invoke()
         RegistryCom.SaveCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "AutoMode", "1")
-        Dim m As New MainForm(Format(Now, "yyyyMMdd"))
+        Dim m As New MainForm(Day)
         m.Show()
         Assert.True(TestEnv.WaitFor(Function() Kaijyo(m)(1).Text <> ""))
         Return m
@@ -64,13 +69,12 @@ Public Class MainFormTests
     <Fact>
     Public Sub MainScreenShowsTheDayWithGradesDaysAndDeadlines()
         ' The day is stored with a stale grade and deadline: the deadline fetch of Shown mends them.
-        TestEnv.Init()
-        Dim dl = GetData.BangumiDL(Day)
-        Assert.True(TestEnv.WaitFor(Function() dl.IsCompleted))
-        Sql("UPDATE KaisaiInfo SET grade='0' WHERE kaijyoNo='12'")
-        Sql("UPDATE RaceInfo SET denwashimekiri='0000' WHERE kaijyoNo='02' AND raceNo='01'")
-        Using m = OpenMain()
-            Assert.Equal(Format(Now, "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
+        Using m = OpenMain(Sub()
+                               Wait(GetData.BangumiDL(Day))
+                               Sql("UPDATE KaisaiInfo SET grade='0' WHERE kaijyoNo='12'")
+                               Sql("UPDATE RaceInfo SET denwashimekiri='0000' WHERE kaijyoNo='02' AND raceNo='01'")
+                           End Sub)
+            Assert.Equal(Format(Today, "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
             Assert.Equal({"［休場］", "[3日目]", "[G3:初　日]", "[5日目]"}, {Info(m, 1), Info(m, 2), Info(m, 12), Info(m, 18)})
             Assert.Equal({"―", "10:40", "20:42"}, {Races(m)(1, 1).Text, Races(m)(2, 1).Text, Races(m)(12, 12).Text})
             Assert.Equal({False, True}, {Kaijyo(m)(1).Enabled, Kaijyo(m)(2).Enabled})
@@ -82,10 +86,10 @@ Public Class MainFormTests
         RegistryCom.SaveCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "KaisaibiF", Day)
         RegistryCom.SaveCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "KaisaibiT", Day)
         Using m = OpenMain()
-            PickDay(m, Now.AddDays(1))
+            PickDay(m, Today.AddDays(1))
             Assert.True(TestEnv.WaitFor(Function() Info(m, 18) = "[最終日]"))
             Assert.Equal({"[4日目]", "[G3:2日目]"}, {Info(m, 2), Info(m, 12)})
-            Assert.Equal(Format(Now.AddDays(1), "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
+            Assert.Equal(Format(Today.AddDays(1), "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
 
             ' テストモード（期間）: every venue open; the period dialog refuses a reversed range, then keeps the period.
             m.ToolStripComboBoxAutoMode.SelectedIndex = CtrlInteger.AutoMode.ManualKikanOpen
@@ -93,17 +97,17 @@ Public Class MainFormTests
             Dim refused As String = Nothing
             TestEnv.WhenOpen(Of SelectKaisaibiKikanForm)(
                 Sub(f)
-                    f.oKaisaiDateF.Value = Now.AddDays(1)
+                    f.oKaisaiDateF.Value = Today.AddDays(1)
                     TestEnv.AnswerMessageBox(DialogResult.OK, Sub(t) refused = t)
                     f.cmdOK.PerformClick()
-                    f.oKaisaiDateF.Value = Now
-                    f.oKaisaiDateT.Value = Now.AddDays(1)
+                    f.oKaisaiDateF.Value = Today
+                    f.oKaisaiDateT.Value = Today.AddDays(1)
                     f.cmdOK.PerformClick()
                 End Sub)
             m.ToolStripButtonDate.PerformClick()
             Assert.Equal("日付の大小関係が不正です。", refused)
-            Assert.Equal(Format(Now.AddDays(1), "yyyyMMdd"), RegistryCom.GetCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "KaisaibiT", ""))
-            Assert.Equal(Format(Now, "yyyy年MM月dd日 ～ ") & Format(Now.AddDays(1), "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
+            Assert.Equal(Format(Today.AddDays(1), "yyyyMMdd"), RegistryCom.GetCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "KaisaibiT", ""))
+            Assert.Equal(Format(Today, "yyyy年MM月dd日 ～ ") & Format(Today.AddDays(1), "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
 
             ' Back to テストモード（単日）: the chosen day again.
             m.ToolStripComboBoxAutoMode.SelectedIndex = CtrlInteger.AutoMode.ManualKaizyoAuto
@@ -158,7 +162,7 @@ Public Class MainFormTests
                 Assert.All(Enumerable.Range(1, t.Count - 1), Sub(i) Assert.True((t(i) - t(i - 1)).TotalMinutes >= If(c = 3, 25, 15)))
             Next
             ' A day without races: every course says so.
-            PickDay(m, Now.AddDays(2))
+            PickDay(m, Today.AddDays(2))
             Assert.True(TestEnv.WaitFor(Function() Info(m, 2) = "［休場］"))
             For c = 1 To 5
                 Dim msg As String = Nothing
