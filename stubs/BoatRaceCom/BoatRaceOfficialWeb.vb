@@ -16,10 +16,9 @@ Namespace Global.BoatRaceCom
             Navigate("raceresult", pKaisaibi, pKaijyoNo, pRaceNo)
         End Sub
 
-        ' e.g. https://www.boatrace.jp/owpc/pc/race/racelist?rno=5&jcd=04&hd=20240102, handed to xdg-open,
-        ' the desktop's opener (Mono cannot hand a URL to the shell).
+        ' e.g. https://www.boatrace.jp/owpc/pc/race/racelist?rno=5&jcd=04&hd=20240102
         Private Sub Navigate(pPage As String, pKaisaibi As String, pKaijyoNo As String, pRaceNo As String)
-            Process.Start("xdg-open", "https://www.boatrace.jp/owpc/pc/race/" & pPage &
+            Call New Kcommon.WebCom().WebNavigate1("https://www.boatrace.jp/owpc/pc/race/" & pPage &
                           "?rno=" & CInt(pRaceNo) & "&jcd=" & CInt(pKaijyoNo).ToString("00") & "&hd=" & pKaisaibi)
         End Sub
 
