@@ -214,7 +214,7 @@ Partial Friend Class MainForm
     Private Sub cmdAutoSet_Click(sender As System.Object, e As System.EventArgs) Handles cmdAutoSet.Click
         Try
             Using frm As New AutoSetConfirmForm
-                frm.ShowDialog()
+                frm.ShowDialog(Me)
             End Using
             Application.DoEvents()
 

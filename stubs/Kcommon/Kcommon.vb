@@ -77,6 +77,8 @@ Namespace Global.Kcommon
     Public Class WebCom
         ' Mono cannot hand a URL or folder to the shell (Win32Exception); xdg-open is the desktop's opener.
         Public Sub WebNavigate1(pUrl As String)
+            ' MONO_IOMAP does not reach a started command: a local path gets the system's separator.
+            If Not pUrl.Contains("://") Then pUrl = pUrl.Replace("\"c, IO.Path.DirectorySeparatorChar)
             Process.Start("xdg-open", """" & pUrl & """")
         End Sub
     End Class

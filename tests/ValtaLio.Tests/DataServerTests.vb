@@ -132,6 +132,14 @@ Public Class DataServerTests
             TestEnv.AnswerMessageBox(DialogResult.OK, Sub(t) shown = t)
             f.cmdSTART.PerformClick()
             Assert.Equal("出力が完了しました。", shown)
+            ' データフォルダ hands the desktop's opener the export folder (checked outside Mono, which
+            ' MONO_IOMAP would let read backslashes).
+            Dim dir = WindowTests.Opener()
+            f.cmdDir.PerformClick()
+            Using p = Process.Start(New ProcessStartInfo("test", "-d """ & WindowTests.Opened(dir, 1).Single() & """") With {.UseShellExecute = False})
+                p.WaitForExit()
+                Assert.Equal(0, p.ExitCode)
+            End Using
         End Using
         Assert.Equal("20261214,20261215", File.ReadAllLines(folder & "/ExportDateInfo.dat").Single())
         Assert.Equal(6, File.ReadAllLines(folder & "/KaisaiInfo.dat").Length)

@@ -227,11 +227,11 @@ Public Class MainFormTests
             Using m2 As New MainForm(Day)
                 Assert.Equal("自動運転設定：お勧め設定", m2.lblAutoSetMsg.Text)
             End Using
-            ' 自分で設定 opens the custom settings window.
-            Dim custom As Boolean
+            ' 自分で設定 opens the custom settings window, whole on the screen.
+            Dim custom As Rectangle
             TestEnv.WhenOpen(Of AutoSetMainForm)(
                 Sub(f)
-                    custom = True
+                    custom = f.Bounds
                     f.cmdClose.PerformClick()
                 End Sub)
             TestEnv.WhenOpen(Of AutoSetConfirmForm)(
@@ -240,7 +240,8 @@ Public Class MainFormTests
                     f.cmdOK.PerformClick()
                 End Sub)
             m.cmdAutoSet.PerformClick()
-            Assert.True(custom)
+            Assert.False(custom.IsEmpty)
+            Assert.True(Screen.PrimaryScreen.Bounds.Contains(custom), custom.ToString())
             Assert.Equal("自動運転設定：自分で設定", m.lblAutoSetMsg.Text)
         End Using
     End Sub

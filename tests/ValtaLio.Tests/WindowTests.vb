@@ -6,7 +6,7 @@ Public Class WindowTests
     ''' Puts first on PATH an "xdg-open" (the desktop's opener the program hands pages and folders
     ''' to) that writes its arguments to opened.txt in the returned folder.
     ''' </summary>
-    Private Shared Function Opener() As String
+    Friend Shared Function Opener() As String
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "t6-open-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         IO.File.WriteAllText(dir & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$*"" >> " & dir & "/opened.txt" & vbLf)
@@ -16,7 +16,7 @@ Public Class WindowTests
     End Function
 
     ''' <summary>Waits for n openings and returns what was opened.</summary>
-    Private Shared Function Opened(dir As String, n As Integer) As String()
+    Friend Shared Function Opened(dir As String, n As Integer) As String()
         Dim lines As String() = {}
         TestEnv.WaitFor(Function()
                             If IO.File.Exists(dir & "/opened.txt") Then lines = IO.File.ReadAllLines(dir & "/opened.txt")
