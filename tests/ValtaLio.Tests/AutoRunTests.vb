@@ -62,10 +62,7 @@ Public Class AutoRunTests
     End Sub
 
     Private Shared Function Shushi(kaisaibi As String) As String
-        Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-            cmd.CommandText = "SELECT CAST(toshikin AS INTEGER) || '/' || CAST(haraimodoshi AS INTEGER) || '/' || CAST(rieki AS INTEGER) FROM ShushiHyo WHERE kaisaibi='" & kaisaibi & "'"
-            Return CStr(cmd.ExecuteScalar())
-        End Using
+        Return CStr(Scalar("SELECT CAST(toshikin AS INTEGER) || '/' || CAST(haraimodoshi AS INTEGER) || '/' || CAST(rieki AS INTEGER) FROM ShushiHyo WHERE kaisaibi=@p0", kaisaibi))
     End Function
 
     Private Shared Function Ended(f As AutoForm) As Boolean
@@ -88,10 +85,7 @@ Public Class AutoRunTests
             Assert.Equal("自動運転を終了しました", f.ToolStriplblMsg.Text)
             Assert.Equal("4000/1500/-2500", Shushi(Day))
             ' The bets the plan stored for race 2: the two favourites to win, 1,000 yen each.
-            Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-                cmd.CommandText = "SELECT group_concat(kachishiki || ':' || kaime || ':' || CAST(toshikin AS INTEGER), ' ') FROM Kaime WHERE kaisaibi='" & Day & "' AND kaijyoNo='18' AND raceNo='02'"
-                Assert.Equal("1:1:1000 1:2:1000", cmd.ExecuteScalar())
-            End Using
+            Assert.Equal("1:1:1000 1:2:1000", Scalar("SELECT group_concat(kachishiki || ':' || kaime || ':' || CAST(toshikin AS INTEGER), ' ') FROM Kaime WHERE kaisaibi=@p0 AND kaijyoNo='18' AND raceNo='02'", Day))
             ' What the grid paints in the race cells: a hit red, a miss black.
             Dim g = Grid(f)
             Using bmp As New Bitmap(g.Width, g.Height)

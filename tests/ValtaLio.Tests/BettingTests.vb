@@ -106,7 +106,7 @@ Public Class BettingTests
 
 End Class
 
-''' <summary>Helpers of BettingTests and HostTests.</summary>
+''' <summary>Helpers of BettingTests and HostTests; Sql and Scalar serve every test class.</summary>
 Friend Module BettingHelpers
 
     Friend Const BetDay As String = "20991230"
@@ -133,6 +133,11 @@ Friend Module BettingHelpers
             da.Fill(dt)
             Return dt
         End Using
+    End Function
+
+    ''' <summary>The first value that Sql selects.</summary>
+    Friend Function Scalar(text As String, ParamArray args() As Object) As Object
+        Return Sql(text, args).Rows(0)(0)
     End Function
 
     ''' <summary>An odds string: one field of GetMaxOddsKeta digits per slot, odds × 10.</summary>

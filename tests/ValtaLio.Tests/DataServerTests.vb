@@ -1,4 +1,3 @@
-Imports System.Data.SQLite
 Imports System.IO
 Imports System.Net
 
@@ -62,13 +61,6 @@ Public Class DataServerTests
             frm.ShowDialog()
         End Using
         Return seen
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Using cn As SQLiteConnection = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-            cmd.CommandText = sql
-            Return cmd.ExecuteScalar()
-        End Using
     End Function
 
     ''' <summary>Packs the four data files of folder into the month's archive under root.</summary>
@@ -148,7 +140,7 @@ Public Class DataServerTests
         ' The export, served as the month's archive, imports back into an emptied table.
         Dim root = Path.Combine(Path.GetTempPath(), "t2-export-" & Guid.NewGuid().ToString("N"))
         Pack(folder, root)
-        Scalar("DELETE FROM ShussoHyo")
+        Sql("DELETE FROM ShussoHyo")
         Using srv = Serve(root)
             Assert.Equal(DONE, Assert.Single(Import(srv)))
         End Using

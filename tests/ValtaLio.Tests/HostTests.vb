@@ -26,9 +26,9 @@ Public Class HostTests
         Sql("UPDATE RaceInfo SET denwaShimekiri='' WHERE kaisaibi=@p0", LoadDay)
         GetData.UpdateDeadLineTimeShoriStart(LoadDay)
         Assert.Equal({"02 3 0", "12 1 4", "18 5 0"}, Sql("SELECT kaijyoNo||' '||nichime||' '||grade FROM KaisaiInfo WHERE kaisaibi=@p0 ORDER BY kaijyoNo", LoadDay).Rows.Cast(Of DataRow).Select(Function(r) r(0)))
-        Assert.Equal("36 1040 予選", Sql("SELECT COUNT(*)||' '||MAX(CASE WHEN kaijyoNo='02' AND raceNo='01' THEN denwaShimekiri||' '||raceName END) FROM RaceInfo WHERE kaisaibi=@p0", LoadDay).Rows(0)(0))
-        Assert.Equal("216 谷口　慎吾", Sql("SELECT COUNT(*)||' '||MAX(CASE WHEN kaijyoNo='02' AND raceNo='01' AND teiban='1' THEN senshuMei END) FROM ShussoHyo WHERE kaisaibi=@p0", LoadDay).Rows(0)(0))
-        Assert.Equal("126 126", Sql("SELECT SUM(kikan='2610')||' '||SUM(kikan='2604') FROM FanTecho").Rows(0)(0))
+        Assert.Equal("36 1040 予選", Scalar("SELECT COUNT(*)||' '||MAX(CASE WHEN kaijyoNo='02' AND raceNo='01' THEN denwaShimekiri||' '||raceName END) FROM RaceInfo WHERE kaisaibi=@p0", LoadDay))
+        Assert.Equal("216 谷口　慎吾", Scalar("SELECT COUNT(*)||' '||MAX(CASE WHEN kaijyoNo='02' AND raceNo='01' AND teiban='1' THEN senshuMei END) FROM ShussoHyo WHERE kaisaibi=@p0", LoadDay))
+        Assert.Equal("126 126", Scalar("SELECT SUM(kikan='2610')||' '||SUM(kikan='2604') FROM FanTecho"))
     End Sub
 
     <Fact>
@@ -41,7 +41,7 @@ Public Class HostTests
             Dim race = Sql("SELECT * FROM RaceInfo WHERE kaisaibi=@p0 AND kaijyoNo='02' AND raceNo='01'", LoadDay).Rows(0)
             Assert.Equal({"1", "1042", "000180002400073001500048800973", "000180002400073001500048800973", "1:180", "1:100/2:130", "1-2:100:1/1-4:250:4/2-4:310:5", "1-2-4:920:4"},
                          {"kakuteiFlg", "oddsKonyuTime", "odds1Konyu", "odds1Saishin", "kekka1", "kekka2", "kekka5", "kekka6"}.Select(Function(c) race(c)))
-            Assert.Equal("1 .20 6.93 3", Sql("SELECT shinnyu||' '||start||' '||shukaiTime||' '||konsetsu11 FROM ShussoHyo WHERE kaisaibi=@p0 AND kaijyoNo='02' AND raceNo='01' AND teiban='1'", LoadDay).Rows(0)(0))
+            Assert.Equal("1 .20 6.93 3", Scalar("SELECT shinnyu||' '||start||' '||shukaiTime||' '||konsetsu11 FROM ShussoHyo WHERE kaisaibi=@p0 AND kaijyoNo='02' AND raceNo='01' AND teiban='1'", LoadDay))
             ' The stored results pay out: 拡連複 1-4 at 250.
             Assert.Equal(250L, DBAccess.GetOddsInfo(LoadDay, "02", "01", 5, 0)(BoatRaceInfo.GetKakuRFPos(1, 4)).haraimodoshiUnit)
             ' A race the data source does not hold: the run is told to retry.

@@ -38,13 +38,6 @@ Public Class MainFormTests
         Return (From k In Enumerable.Range(1, 24) From n In Enumerable.Range(1, 12) Where r(k, n).Checked Select k & "-" & n).ToList()
     End Function
 
-    Private Shared Function Sql(text As String) As Object
-        Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-            cmd.CommandText = text
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ''' <summary>Picks a day with the date button of a single-day mode (SelectKaisaibiForm).</summary>
     Private Shared Sub PickDay(m As MainForm, d As Date)
         TestEnv.WhenOpen(Of SelectKaisaibiForm)(
@@ -265,7 +258,7 @@ Public Class MainFormTests
             m.ToolStripButtonDataBaseMaintenance.PerformClick()
             Assert.True(TestEnv.WaitFor(Function() Info(m, 2) = "[3日目]"))
             Assert.Equal({"全てのデータが削除されますが、よろしいですか？", "初期化が完了しました"}, seen)
-            Assert.Equal(0L, Sql("SELECT COUNT(*) FROM ShushiHyo"))
+            Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM ShushiHyo"))
         End Using
     End Sub
 

@@ -35,13 +35,6 @@ Public Class WindowTests
         End Using
     End Sub
 
-    Private Shared Sub Sql(text As String)
-        Using cn = DBManager.GetConnectDB(), cmd = cn.CreateCommand()
-            cmd.CommandText = text
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>The sample data's row of a race of 2026-12-14, alone in RaceInfo, with no bets.</summary>
     Private Shared Sub SampleRace(kaijyoNo As String, raceNo As String)
         Dim line = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "RaceInfo.dat"),
