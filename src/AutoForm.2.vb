@@ -348,7 +348,7 @@ Partial Class AutoForm
                 For menid2 = menid1 + 1 To 6
                     ' This is a descending exchange sort: a larger total moves forward, and ninki
                     ' is swapped in the same step so each boat number stays with its total.
-                    If KinngakuGokei2(menid1) < KinngakuGokei2(menid2) Then
+                    If KinngakuGokei2(menid1) < KinngakuGokei2(menid2) OrElse (KinngakuGokei2(menid1) = KinngakuGokei2(menid2) AndAlso ninki(menid1) > ninki(menid2)) Then
                         sp = KinngakuGokei2(menid1)
                         KinngakuGokei2(menid1) = KinngakuGokei2(menid2)
                         KinngakuGokei2(menid2) = sp
