@@ -314,6 +314,7 @@ Partial Friend Class AutoForm
 
                 Finally
                     pG.Clip = lClip
+                    lClip.Dispose()
                     ' Each measured Region is disposed here, because MeasureCharacterRanges
                     ' returns new ones.
                     For Each lRegion As Region In lRegions
