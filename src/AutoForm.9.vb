@@ -317,7 +317,7 @@ Partial Friend Class AutoForm
                                                     ' the database. The status is overwritten here so
                                                     ' that the planning step below sees it.
                                                     If TypeChangeCom.DBNull2Str(dt.Rows(0)("chushiFlg")) = "1" Or TypeChangeCom.DBNull2Str(dt.Rows(0)("chushiFlg")) = "2" Then
-                                                        Me.ShoriKaijyoInfo(kaijyoLp).RaceInfo(raceLp).status = RETSU_SU
+                                                        Me.ShoriKaijyoInfo(kaijyoLp).RaceInfo(raceLp).status = "12"
                                                     End If
                                                 End If
                                             End Using
