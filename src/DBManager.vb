@@ -175,8 +175,8 @@ Module DBManager
     '------------------------------------
     Public Function GetComDBConnectionString() As String
         ' Example in mode 2 with the assembly named App: "Data Source = <common application
-        ' data>\App\DataBase\App.data;Pooling = false;Version = 3;LegacyFormat = False;SyncMode =
-        ' 0;JournalMode = 5".
+        ' data>\App\DataBase\App.data;Pooling = false;Version = 3;LegacyFormat = False;Synchronous =
+        ' Off;JournalMode = 5".
         Dim strCmd As New StringBuilder("")
         'SQLiteの接続文字列取得（本アプリのDB）
         strCmd.Append("Data Source = ")
@@ -198,8 +198,8 @@ Module DBManager
             strCmd.Append(";JournalMode = ")
             strCmd.Append(4)
         ElseIf DATABASE_REGISTER_MODE = 2 Then
-            strCmd.Append(";SyncMode = ")
-            strCmd.Append(0)
+            strCmd.Append(";Synchronous = ")
+            strCmd.Append("Off")
             strCmd.Append(";JournalMode = ")
             strCmd.Append(5)
         End If
