@@ -90,9 +90,12 @@ Friend Class DataBaseMaintenanceForm
                 Dim strFname As String
                 Dim files() As String
                 files = System.IO.Directory.GetFiles(DataBasePath, "*." & DATABASE_EXTENSION)
+                ' A file still held open elsewhere throws here, before any file has been deleted.
                 For Each strFname In files
-                    ' A file still held open makes Delete throw. Earlier files are then already
-                    ' gone and CheckCreateTable is not reached.
+                    Using fs As New System.IO.FileStream(strFname, System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite, System.IO.FileShare.None)
+                    End Using
+                Next strFname
+                For Each strFname In files
                     System.IO.File.Delete(strFname)
                 Next strFname
                 ' Recreates the databases and their tables after every file has been removed.
