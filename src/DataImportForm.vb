@@ -220,9 +220,12 @@ Friend Class DataImportForm
             ' reported at the outer catch.
             wFileNumber = FreeFile()
             FileOpen(wFileNumber, wCsvFiles(0), OpenMode.Input, OpenAccess.Default)
-            wAlpFileName = LineInput(wFileNumber)      '対象の出力ファイル
-            wInpArray = Split(wAlpFileName, ",")
-            FileClose(wFileNumber)
+            Try
+                wAlpFileName = LineInput(wFileNumber)      '対象の出力ファイル
+                wInpArray = Split(wAlpFileName, ",")
+            Finally
+                FileClose(wFileNumber)
+            End Try
 
             wKaishibi = wInpArray(0)
             wKanryobi = wInpArray(1)
@@ -550,6 +553,7 @@ Friend Class DataImportForm
                         Catch ex As Exception
                             ' The rollback comes before rethrowing, so a failed month leaves no
                             ' partial inserts.
+                            FileClose(wFileNumber)
                             trn.Rollback()
                             Throw ex
                         End Try
