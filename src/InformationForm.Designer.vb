@@ -103,7 +103,7 @@ Partial Class InformationForm
         Me.txtMsgGroup.Name = "txtMsgGroup"
         Me.txtMsgGroup.ReadOnly = True
         Me.txtMsgGroup.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.txtMsgGroup.Size = New System.Drawing.Size(983, 641)
+        Me.txtMsgGroup.Size = New System.Drawing.Size(961, 571)
         Me.txtMsgGroup.TabIndex = 4
         '
         'TabPage3
@@ -129,7 +129,7 @@ Partial Class InformationForm
         Me.txtMsgInd.Name = "txtMsgInd"
         Me.txtMsgInd.ReadOnly = True
         Me.txtMsgInd.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.txtMsgInd.Size = New System.Drawing.Size(983, 641)
+        Me.txtMsgInd.Size = New System.Drawing.Size(961, 571)
         Me.txtMsgInd.TabIndex = 3
         '
         'cmdClose
