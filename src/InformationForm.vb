@@ -9,16 +9,16 @@ Friend Class InformationForm
 
         'WebClientオブジェクトの作成
         Try
-            Dim myWc As New System.Net.WebClient()
+            Using myWc As New System.Net.WebClient()
 
             myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
             myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
 
             'データを送受信するためのストリームを取得する
-            Dim resStream As Stream = myWc.OpenRead(AppProgramAdmin.URL_MSG_COM)
+            Using resStream As Stream = myWc.OpenRead(AppProgramAdmin.URL_MSG_COM)
             '受信用ストリームを開く
             'テキストを取得するときは適切なEncoding('UTF-8'など)を指定する
-            Dim sr As New StreamReader(resStream, System.Text.Encoding.GetEncoding("UTF-8"))
+            Using sr As New StreamReader(resStream, System.Text.Encoding.GetEncoding("UTF-8"))
 
             ' The whole body is read as UTF-8, whatever charset the server declares, before it is
             ' shown.
@@ -30,6 +30,9 @@ Friend Class InformationForm
             resStream.Close()
             resStream.Dispose()
             myWc.Dispose()
+            End Using
+            End Using
+            End Using
 
         Catch ex As Exception
             ' Any download or decoding failure leaves this tab blank with no message, and the
