@@ -78,7 +78,7 @@ Partial Friend Class MailSetForm
         'txtSmtpPortNo
         '
         Me.txtSmtpPortNo.Location = New System.Drawing.Point(79, 177)
-        Me.txtSmtpPortNo.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
+        Me.txtSmtpPortNo.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.txtSmtpPortNo.Name = "txtSmtpPortNo"
         Me.txtSmtpPortNo.Size = New System.Drawing.Size(50, 19)
         Me.txtSmtpPortNo.TabIndex = 29
