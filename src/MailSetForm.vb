@@ -81,7 +81,7 @@ Friend Class MailSetForm
             End If
 
             If Regex.IsMatch(Me.txtMailAddressTo.Text,
-                             "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,4}$", RegexOptions.IgnoreCase) = False Then
+                             "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,}$", RegexOptions.IgnoreCase) = False Then
                 Me.txtMailAddressTo.Focus()
                 Call MsgBoxTop("メールアドレス(To)の形式が正しくありません。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Function
@@ -94,7 +94,7 @@ Friend Class MailSetForm
             End If
 
             If Regex.IsMatch(Me.txtMailAddressFrom.Text,
-                             "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,4}$", RegexOptions.IgnoreCase) = False Then
+                             "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,}$", RegexOptions.IgnoreCase) = False Then
                 Me.txtMailAddressFrom.Focus()
                 Call MsgBoxTop("メールアドレス(From)の形式が正しくありません。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Function
@@ -123,9 +123,6 @@ Friend Class MailSetForm
         Dim strSmtpServerLoginPassword As String
         strSmtpServerLoginPassword = Trim$(Me.txtSmtpServerPassword.Text)
 
-        Dim iSmtpServerPortNo As Integer
-        iSmtpServerPortNo = CInt(Trim$(Me.txtSmtpPortNo.Text))
-
         Try
             If Trim$(Me.txtSmtpServer.Text) = "" Then
                 Me.txtSmtpServer.Focus()
@@ -145,7 +142,7 @@ Friend Class MailSetForm
                 Exit Function
             End If
 
-            ' The port box is a NumericUpDown limited to 0 to 999 by the designer. These checks
+            ' The port box is a NumericUpDown limited to 0 to 65535 by the designer. These checks
             ' only see its text, which can be blank after the user clears it.
             If Trim$(Me.txtSmtpPortNo.Text) = "" Then
                 Me.txtSmtpPortNo.Focus()
@@ -157,6 +154,9 @@ Friend Class MailSetForm
                 Call MsgBoxTop("送信サーバーのポート番号は数値を入力してください。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Function
             End If
+
+            Dim iSmtpServerPortNo As Integer
+            iSmtpServerPortNo = CInt(Trim$(Me.txtSmtpPortNo.Text))
 
             CheckSmtpServer = 0
 
@@ -273,7 +273,7 @@ Friend Class MailSetForm
         Me.txtSmtpServerAccount.Text = RegistryCom.GetCurrentUserRegistry(REG_MAIL_SUBKEY, "SmtpServerAccount", Auto.REG_INI_SMTP_MAIL_SERVER_ACCOUNT)
         Me.txtSmtpServerPassword.Text = RegistryCom.GetCurrentUserRegistry(REG_MAIL_SUBKEY, "SmtpServerPassword", Auto.REG_INI_SMTP_MAIL_SERVER_PASSWORD)
         ' Setting the port box's text from the registry assumes the stored value is a number
-        ' within the box's 0 to 999 range.
+        ' within the box's 0 to 65535 range.
         Me.txtSmtpPortNo.Text = RegistryCom.GetCurrentUserRegistry(REG_MAIL_SUBKEY, "SmtpPortNo", Auto.REG_INI_SMTP_MAIL_PORT_NO)
     End Sub
 
