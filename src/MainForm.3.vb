@@ -79,22 +79,25 @@ Partial Friend Class MainForm
                     ' The pattern ID is zero-padded to three characters, e.g. "7" gives
                     ' "p007.ref". IDs of three or more characters are used unchanged.
                     Dim URL_REF As String = PATTERN_FOLDER_URL & "p" & Pattern.ToString.PadLeft(3, "0") & ".ref"
-                    Dim wc_ref As New System.Net.WebClient
-                    wc_ref.Headers.Add(WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
-                    wc_ref.Headers.Add(WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
+                    Using wc_ref As New System.Net.WebClient
+                        wc_ref.Headers.Add(WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
+                        wc_ref.Headers.Add(WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
 
-                    Dim st_ref As System.IO.Stream = wc_ref.OpenRead(URL_REF)
-                    Dim sr_ref As New System.IO.StreamReader(st_ref)
-                    ' Only the first character of the .ref file is used as the key. An empty file
-                    ' gives "", which skips the .par download and leaves the existing
-                    ' recommended-setting values unchanged.
-                    IdKey = Mid(sr_ref.ReadToEnd(), 1, 1)
+                        Using st_ref As System.IO.Stream = wc_ref.OpenRead(URL_REF)
+                            Using sr_ref As New System.IO.StreamReader(st_ref)
+                                ' Only the first character of the .ref file is used as the key. An empty file
+                                ' gives "", which skips the .par download and leaves the existing
+                                ' recommended-setting values unchanged.
+                                IdKey = Mid(sr_ref.ReadToEnd(), 1, 1)
 
-                    sr_ref.Close()
-                    sr_ref.Dispose()
-                    st_ref.Close()
-                    st_ref.Dispose()
-                    wc_ref.Dispose()
+                                sr_ref.Close()
+                                sr_ref.Dispose()
+                                st_ref.Close()
+                                st_ref.Dispose()
+                                wc_ref.Dispose()
+                            End Using
+                        End Using
+                    End Using
                 Catch ex As Net.WebException
                     ' The "(1)" and "(2)" in the messages show which of the two downloads failed.
                     ' Either one aborts the start before any mode or venue is saved.
@@ -112,19 +115,23 @@ Partial Friend Class MainForm
                         ' The key from the .ref file selects the file, e.g. pattern "12" with key
                         ' "b" reads "p012_b.par".
                         Dim URL_PAR As String = PATTERN_FOLDER_URL & "p" & Pattern.ToString.PadLeft(3, "0") & "_" & IdKey & ".par"
-                        Dim wc_par As New System.Net.WebClient
-                        wc_par.Headers.Add(WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
-                        wc_par.Headers.Add(WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
+                        Dim PatText As String
+                        Using wc_par As New System.Net.WebClient
+                            wc_par.Headers.Add(WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
+                            wc_par.Headers.Add(WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
 
-                        Dim st_par As System.IO.Stream = wc_par.OpenRead(URL_PAR)
-                        Dim sr_par As New System.IO.StreamReader(st_par)
-                        Dim PatText As String = sr_par.ReadToEnd()
+                            Using st_par As System.IO.Stream = wc_par.OpenRead(URL_PAR)
+                                Using sr_par As New System.IO.StreamReader(st_par)
+                                    PatText = sr_par.ReadToEnd()
 
-                        sr_par.Close()
-                        sr_par.Dispose()
-                        st_par.Close()
-                        st_par.Dispose()
-                        wc_par.Dispose()
+                                    sr_par.Close()
+                                    sr_par.Dispose()
+                                    st_par.Close()
+                                    st_par.Dispose()
+                                    wc_par.Dispose()
+                                End Using
+                            End Using
+                        End Using
 
                         ' The .par text is a list of name=value pairs separated by ":". Each pair
                         ' is written to the recommended-settings subkey in file order. Only
