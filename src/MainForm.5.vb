@@ -243,7 +243,7 @@ Partial Friend Class MainForm
 
 
 						'グレードの種類
-						Select Case dt.Rows(i).Item("grade")
+						Select Case If(IsDBNull(dt.Rows(i).Item("grade")), "", dt.Rows(i).Item("grade"))
 							Case "1"
 								sKaisaiChuu = "SG:"
 
