@@ -64,8 +64,8 @@ Partial Friend Class MainForm
                         With BangumiInfo(cnt)
                             .kaijyoNo = dtb1.Rows(r)("kaijyoNo")
                             .kaijyoName = BoatRaceInfo.GetKaijyoName(.kaijyoNo)
-                            .title = Trim(dtb1.Rows(r)("title"))
-                            rs = Trim(dtb1.Rows(r)("nichime"))
+                            .title = Trim(dtb1.Rows(r)("title").ToString)
+                            rs = Trim(dtb1.Rows(r)("nichime").ToString)
                             ' A non-numeric day number becomes "0", which counts no earlier days
                             ' in the score below.
                             If IsNumeric(rs) Then
@@ -76,7 +76,7 @@ Partial Friend Class MainForm
                             If .nichime = "1" Then
                                 .nichimeMoji = "初日"
                             Else
-                                .nichimeMoji = Trim(dtb1.Rows(r)("nichime")) & "日目"
+                                .nichimeMoji = Trim(dtb1.Rows(r)("nichime").ToString) & "日目"
                             End If
                             .raceNo = dtb1.Rows(r)("raceNo")
                             .raceName = Trim(dtb1.Rows(r)("raceName"))
