@@ -30,7 +30,7 @@ Partial Friend Class MainForm
             End If
             Try
                 Dim listData As String
-                Dim wc As New System.Net.WebClient
+                Using wc As New System.Net.WebClient
                 wc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
                 wc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
                 Dim st As System.IO.Stream
@@ -43,13 +43,15 @@ Partial Friend Class MainForm
                 Else
                     st = wc.OpenRead(URL_KYOTEI_IMP_DATA & IMPORT_DATA_LST & "?" & Format(Now, "yyyyMMddHHmmss"))
                 End If
-                Dim sr As New System.IO.StreamReader(st)
+                Using sr As New System.IO.StreamReader(st)
                 listData = sr.ReadToEnd()
                 sr.Close()
                 sr.Dispose()
                 st.Close()
                 st.Dispose()
                 wc.Dispose()
+                End Using
+                End Using
                 ' An empty response also saves an empty string, so a previously stored list never
                 ' survives an empty download.
                 If listData <> "" Then
