@@ -14,11 +14,11 @@ Partial Class MsgTokusen2Form
 
         Try
 
-            Dim client As New System.Net.WebClient
+            Using client As New System.Net.WebClient
             client.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
             client.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
-            Dim st As System.IO.Stream = client.OpenRead(AppProgramAdmin.URL_MSG_TOKUSEN2)
-            Dim sr As New System.IO.StreamReader(st, System.Text.Encoding.GetEncoding("UTF-8"))
+            Using st As System.IO.Stream = client.OpenRead(AppProgramAdmin.URL_MSG_TOKUSEN2)
+            Using sr As New System.IO.StreamReader(st, System.Text.Encoding.GetEncoding("UTF-8"))
             Dim s As String = sr.ReadToEnd()
 
             txtMsgPay.Text = s
@@ -28,6 +28,9 @@ Partial Class MsgTokusen2Form
             st.Close()
             st.Dispose()
             client.Dispose()
+            End Using
+            End Using
+            End Using
 
 
         Catch ex As Exception
