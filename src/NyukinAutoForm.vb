@@ -142,10 +142,13 @@ Friend Class NyukinAutoForm
 
         Catch ex As Exception
             Call MsgBoxTop(ex.Message, APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1)
+            ButtonStatus(True)
         Finally
-            ' Always restarted. If the deposit throws, _NyukinFlg stays 0 and the deposit is
+            ' Restarted while the deposit has not run. If the deposit throws, _NyukinFlg stays 0 and the deposit is
             ' retried on the next tick.
-            Timer2.Enabled = True
+            If _NyukinFlg = 0 Then
+                Timer2.Enabled = True
+            End If
         End Try
 
     End Sub
