@@ -6,7 +6,7 @@ Friend Class SelectKaisaibiKikanForm
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
 
-            If (Me.oKaisaiDateF.Value > Me.oKaisaiDateT.Value) Then
+            If (Me.oKaisaiDateF.Value.Date > Me.oKaisaiDateT.Value.Date) Then
                 MsgBoxTop("日付の大小関係が不正です。", APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 ' Returning here leaves the dialog open so the user can correct the range.
                 Return
