@@ -109,6 +109,7 @@ Friend Class ShushiForm
             ' Runs only after the table delete has committed. If DeleteShushiAll throws, the array
             ' and the display keep their old contents.
             ReDim _Shushi(0)
+            Call ReadShushiHyo()
             Call SetShushiHyo()
         Catch ex As Exception
             Call Exception_Shori(ex)
@@ -308,6 +309,10 @@ Friend Class ShushiForm
                 VScrollShushi.Visible = False
             End If
 
+            If VScrollShushi.Value > Math.Max(0, UBound(_Shushi) - CNT_SHUSHIHYO_ROW) Then
+                VScrollShushi.Value = Math.Max(0, UBound(_Shushi) - CNT_SHUSHIHYO_ROW)
+            End If
+
         Catch ex As Exception
             Throw
         End Try
@@ -321,6 +326,7 @@ Friend Class ShushiForm
     '
     Private Sub VScrollShushi_Scroll(ByVal eventSender As Object, ByVal eventArgs As ScrollEventArgs) Handles VScrollShushi.Scroll
         Try
+            VScrollShushi.Value = eventArgs.NewValue
             Call SetShushiHyo()
         Catch ex As Exception
             Call Exception_Shori(ex)
@@ -679,6 +685,7 @@ Friend Class ShushiForm
             End Try
 
             ' A failed or rolled-back delete throws past this line, so no redraw happens then.
+            ReadShushiHyo()
             SetShushiHyo()
 
         Catch ex As Exception
