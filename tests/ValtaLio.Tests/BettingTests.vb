@@ -72,7 +72,7 @@ Public Class BettingTests
     End Sub
 
     <Fact>
-    Public Sub SkipRuleA1SkipsOnTheFavouritesOddsAndMarksMissingOdds()
+    Public Sub SkipRulesA1AndB1SkipOnOddsAndRankAndMarkMissingOdds()
         TestEnv.Init()
         WriteRace("01", "01", "odds3Konyu", OddsText({2.7D}.Concat(Enumerable.Repeat(50D, 29)).ToArray()))
         WriteRace("01", "02", "odds3Konyu", OddsText({3.1D}.Concat(Enumerable.Repeat(50D, 29)).ToArray()))
@@ -85,6 +85,15 @@ Public Class BettingTests
                 TestEnv.CallPrivate(f, "MiokuriCheck", 1, BetDay, "01", race)
             Next
             Assert.Equal({"5 SKIP_A1", "0 ", "8 2T-ODDS"}, {1, 2, 3}.Select(Function(r) $"{RaceState(f, 1, r, "status")} {RaceState(f, 1, r, "msg")}"))
+        End Using
+        ' Skip unless boat 1 is 4th in popularity. Only 3-4 and 3-5 have odds: boats 3, 4, 5 lead,
+        ' and of the tied boats 1, 2, 6 the lower number ranks first, so boat 1 is 4th.
+        WriteRace("01", "04", "odds3Konyu", OddsText(Enumerable.Range(1, 30).Select(Function(n) If(n = 13 OrElse n = 14, 5D, 0D)).ToArray()))
+        ResetAutoSettings()
+        Settings(REG_AUTOSET_CUSTOM_SUBKEY, "MiokuriB1", "1", "MiokuriB1_Ninki", "3")
+        Using f = StartAuto(BetDay)
+            TestEnv.CallPrivate(f, "MiokuriCheck", 1, BetDay, "01", "04")
+            Assert.Equal("0 ", $"{RaceState(f, 1, 4, "status")} {RaceState(f, 1, 4, "msg")}")
         End Using
     End Sub
 

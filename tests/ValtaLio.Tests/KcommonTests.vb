@@ -63,7 +63,7 @@ Public Class KcommonTests
 
     <Fact>
     Public Sub TestMailReachesTheSmtpServer()
-        ' The port box allows 0-999, so the listener takes a free port there.
+        ' The listener takes a free port from 999 down.
         Dim listener As Sockets.TcpListener = Nothing
         Dim port = 999
         Do

@@ -71,6 +71,10 @@ Public Class MainFormTests
             Assert.Equal({"［休場］", "[3日目]", "[G3:初　日]", "[5日目]"}, {Info(m, 1), Info(m, 2), Info(m, 12), Info(m, 18)})
             Assert.Equal({"―", "10:40", "20:42"}, {Races(m)(1, 1).Text, Races(m)(2, 1).Text, Races(m)(12, 12).Text})
             Assert.Equal({False, True}, {Kaijyo(m)(1).Enabled, Kaijyo(m)(2).Enabled})
+            ' A meeting stored without a grade shows no prefix, and the venues after it are still marked.
+            Sql("UPDATE KaisaiInfo SET grade=NULL WHERE kaijyoNo='02'")
+            TestEnv.CallPrivate(m, "ReadKaisaiJyo", Day)
+            Assert.Equal({"[3日目]", "[G3:初　日]"}, {Info(m, 2), Info(m, 12)})
         End Using
     End Sub
 
@@ -101,6 +105,18 @@ Public Class MainFormTests
             Assert.Equal("日付の大小関係が不正です。", refused)
             Assert.Equal(Format(Today.AddDays(1), "yyyyMMdd"), RegistryCom.GetCurrentUserRegistry(REG_AUTOSET_COM_SUBKEY, "KaisaibiT", ""))
             Assert.Equal(Format(Today, "yyyy年MM月dd日 ～ ") & Format(Today.AddDays(1), "yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
+            ' A one-day period whose start keeps the time of day is taken.
+            TestEnv.WhenOpen(Of SelectKaisaibiKikanForm)(
+                Sub(f)
+                    f.oKaisaiDateF.Value = Now
+                    f.oKaisaiDateT.Value = Today
+                    TestEnv.AnswerMessageBox(DialogResult.OK, Sub(t) refused = t & " (one day)")
+                    f.cmdOK.PerformClick()
+                    If f.DialogResult <> DialogResult.OK Then f.cmdCancel.PerformClick()
+                End Sub)
+            m.ToolStripButtonDate.PerformClick()
+            Assert.Equal("日付の大小関係が不正です。", refused)
+            Assert.Equal(Format(Today, "yyyy年MM月dd日 ～ yyyy年MM月dd日"), m.ToolStripButtonDate.Text)
 
             ' Back to テストモード（単日）: the chosen day again.
             m.ToolStripComboBoxAutoMode.SelectedIndex = CtrlInteger.AutoMode.ManualKaizyoAuto
@@ -154,6 +170,10 @@ Public Class MainFormTests
                 Assert.True(t.Count > 1 AndAlso t(0).Hours >= 9)
                 Assert.All(Enumerable.Range(1, t.Count - 1), Sub(i) Assert.True((t(i) - t(i - 1)).TotalMinutes >= If(c = 3, 25, 15)))
             Next
+            ' Course 4 loads every race, also those whose meeting row is missing.
+            Sql("DELETE FROM KaisaiInfo WHERE kaijyoNo='18'")
+            Course(m, 4)
+            Assert.Equal(picks(3), Picked(m))
             ' A day without races: every course says so.
             PickDay(m, Today.AddDays(2))
             Assert.True(TestEnv.WaitFor(Function() Info(m, 2) = "［休場］"))

@@ -179,7 +179,7 @@ Public Class WindowTests
     End Sub
 
     ' 16: three days in ShushiHyo as the run writes a new day; × deletes the middle one, クリア the
-    ' rest.
+    ' rest; then deleting at the end of a longer sheet.
     <Fact>
     Public Sub ProfitLossSheetShowsDeletesAndClears()
         TestEnv.Init()
@@ -203,6 +203,18 @@ Public Class WindowTests
         Using f As New ShushiForm
             f.Show()
             Assert.Equal("", Texts(f, "lblNaiyo2")(0))
+        End Using
+        ' 22 days, the sheet scrolled to the end: deleting the last two leaves 20, all on one page.
+        For d = 1 To 22
+            AddRow(DBManager.TABLE_SHUSHIHYO, DBManager.COL_SHUSHIHYO, "202701" & d.ToString("00"), 100, 0, -100)
+        Next
+        Using f As New ShushiForm
+            f.Show()
+            f.VScrollShushi.Value = 2
+            DirectCast(TestEnv.GetPrivate(f, "cmdDel"), Button())(20).PerformClick()
+            DirectCast(TestEnv.GetPrivate(f, "cmdDel"), Button())(20).PerformClick()
+            Assert.Equal({"2027/01/01", "2027/01/20"}, {Texts(f, "lblNaiyo2")(0), Texts(f, "lblNaiyo2")(19)})
+            Assert.False(f.VScrollShushi.Visible)
         End Using
     End Sub
 
