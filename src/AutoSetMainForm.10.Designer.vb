@@ -1,4 +1,0 @@
-Partial Class AutoSetMainForm
-    Inherits System.Windows.Forms.Form
-
-End Class
