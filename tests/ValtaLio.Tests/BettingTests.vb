@@ -1,8 +1,8 @@
 Imports Microsoft.Win32
 Imports Bet = BoatRaceCom.KaimeCom.KaimeStruct
 
-' Issue 5 (BoatRaceCom's records as DBAccess, the automatic run and the race analysis use them)
-' and issue 9 items 2 and 3, on race rows the tests write for a day no sample data uses.
+' BoatRaceCom's records as DBAccess, the automatic run and the race analysis use them, and the
+' bet and skip rules, on race rows the tests write for a day no sample data uses.
 Public Class BettingTests
     Implements IDisposable
 

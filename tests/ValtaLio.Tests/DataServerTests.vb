@@ -90,7 +90,7 @@ Public Class DataServerTests
             Import(srv)
         End Using
         Dim before = Scalar(ROWS)
-        Dim root = Path.Combine(Path.GetTempPath(), "t2-broken-" & Guid.NewGuid().ToString("N"))
+        Dim root = Path.Combine(Path.GetTempPath(), "broken-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(root, "kyotei/data"))
         File.WriteAllText(Path.Combine(root, "kyotei/data/kt202612.lzh"), "not an archive")
         Using srv = Serve(root)
@@ -138,7 +138,7 @@ Public Class DataServerTests
         Assert.Equal(72, File.ReadAllLines(folder & "/RaceInfo.dat").Length)
         Assert.Equal({35}, File.ReadAllLines(folder & "/ShussoHyo.dat").Select(Function(l) Split(l, "$|").Length).Distinct())
         ' The export, served as the month's archive, imports back into an emptied table.
-        Dim root = Path.Combine(Path.GetTempPath(), "t2-export-" & Guid.NewGuid().ToString("N"))
+        Dim root = Path.Combine(Path.GetTempPath(), "export-" & Guid.NewGuid().ToString("N"))
         Pack(folder, root)
         Sql("DELETE FROM ShussoHyo")
         Using srv = Serve(root)

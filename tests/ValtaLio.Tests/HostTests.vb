@@ -1,4 +1,4 @@
-' Issue 6 (BoatRaceCom's host classes as the program uses them) and job 14, the balance screen.
+' BoatRaceCom's host classes as the program uses them, and the balance screen.
 Public Class HostTests
     Implements IDisposable
 

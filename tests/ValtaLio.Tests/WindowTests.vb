@@ -1,5 +1,5 @@
-' Race analysis (13), deposit reservation (15), profit/loss sheet (16), and the main window's
-' official site and venue links (21), log folder (22) and exit (24).
+' Race analysis, deposit reservation, profit/loss sheet, and the main window's official site and
+' venue links, log folder and exit.
 Public Class WindowTests
 
     ''' <summary>
@@ -7,7 +7,7 @@ Public Class WindowTests
     ''' to) that writes its arguments to opened.txt in the returned folder.
     ''' </summary>
     Friend Shared Function Opener() As String
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "t6-open-" & Guid.NewGuid().ToString("N"))
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "opener-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         IO.File.WriteAllText(dir & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$*"" >> " & dir & "/opened.txt" & vbLf)
         Process.Start("chmod", "+x " & dir & "/xdg-open").WaitForExit()
@@ -49,7 +49,7 @@ Public Class WindowTests
         Return DirectCast(TestEnv.GetPrivate(f, field), Control()).Skip(1).Select(Function(c) c.Text).ToArray()
     End Function
 
-    ' 13: 戸田 5R of 2026-12-14 (decided, boat 4 returned) with a refunded 単勝, a missed and a hit
+    ' 戸田 5R of 2026-12-14 (decided, boat 4 returned) with a refunded 単勝, a missed and a hit
     ' 3連単; then 住之江 5R, not decided and without bets, opens on the bet type picked before.
     <Fact>
     Public Sub RaceAnalysisShowsBetsOddsResultsAndOpensPages()
@@ -112,7 +112,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    ' 15: a reservation for the next minute deposits 3,000 yen through the betting stand-in and
+    ' A reservation for the next minute deposits 3,000 yen through the betting stand-in and
     ' closes; a time in the current minute has passed; another reservation is cancelled (No keeps
     ' it, Yes closes it) and deposits nothing.
     <Fact>
@@ -178,7 +178,7 @@ Public Class WindowTests
         Assert.Equal("2", RegistryCom.GetCurrentUserRegistry(REG_AUTO_NYUKIN_SUBKEY, "NmoneyIndex", ""))
     End Sub
 
-    ' 16: three days in ShushiHyo as the run writes a new day; × deletes the middle one, クリア the
+    ' Three days in ShushiHyo as the run writes a new day; × deletes the middle one, クリア the
     ' rest; then deleting at the end of a longer sheet.
     <Fact>
     Public Sub ProfitLossSheetShowsDeletesAndClears()
@@ -218,7 +218,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    ' 21: the venue-name link of 住之江 opens the home page stored for venue 12; オフィシャルサイト
+    ' The venue-name link of 住之江 opens the home page stored for venue 12; オフィシャルサイト
     ' opens the official site.
     <Fact>
     Public Sub VenueLinkAndOfficialSiteOpenTheirPages()
@@ -235,7 +235,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    ' 22: ログ on the tool bar's menu opens the log folder.
+    ' ログ on the tool bar's menu opens the log folder.
     <Fact>
     Public Sub LogMenuOpensLogFolder()
         TestEnv.Init()
@@ -248,7 +248,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    ' 24: 終了 closes the main window once its day is loaded.
+    ' 終了 closes the main window once its day is loaded.
     <Fact>
     Public Sub ExitClosesMainWindow()
         TestEnv.Init()
