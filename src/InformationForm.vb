@@ -11,27 +11,21 @@ Friend Class InformationForm
         Try
             Using myWc As New System.Net.WebClient()
 
-            myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
-            myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
+                myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
+                myWc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
 
-            'データを送受信するためのストリームを取得する
-            Using resStream As Stream = myWc.OpenRead(AppProgramAdmin.URL_MSG_COM)
-            '受信用ストリームを開く
-            'テキストを取得するときは適切なEncoding('UTF-8'など)を指定する
-            Using sr As New StreamReader(resStream, System.Text.Encoding.GetEncoding("UTF-8"))
+                'データを送受信するためのストリームを取得する
+                Using resStream As Stream = myWc.OpenRead(AppProgramAdmin.URL_MSG_COM)
+                    '受信用ストリームを開く
+                    'テキストを取得するときは適切なEncoding('UTF-8'など)を指定する
+                    Using sr As New StreamReader(resStream, System.Text.Encoding.GetEncoding("UTF-8"))
 
-            ' The whole body is read as UTF-8, whatever charset the server declares, before it is
-            ' shown.
-            Dim resText As String = sr.ReadToEnd()
-            txtMsgCom.Text = resText
-            sr.Close()
-            sr.Dispose()
-
-            resStream.Close()
-            resStream.Dispose()
-            myWc.Dispose()
-            End Using
-            End Using
+                        ' The whole body is read as UTF-8, whatever charset the server declares, before it is
+                        ' shown.
+                        Dim resText As String = sr.ReadToEnd()
+                        txtMsgCom.Text = resText
+                    End Using
+                End Using
             End Using
 
         Catch ex As Exception

@@ -89,12 +89,6 @@ Partial Friend Class MainForm
                                 ' gives "", which skips the .par download and leaves the existing
                                 ' recommended-setting values unchanged.
                                 IdKey = Mid(sr_ref.ReadToEnd(), 1, 1)
-
-                                sr_ref.Close()
-                                sr_ref.Dispose()
-                                st_ref.Close()
-                                st_ref.Dispose()
-                                wc_ref.Dispose()
                             End Using
                         End Using
                     End Using
@@ -123,12 +117,6 @@ Partial Friend Class MainForm
                             Using st_par As System.IO.Stream = wc_par.OpenRead(URL_PAR)
                                 Using sr_par As New System.IO.StreamReader(st_par)
                                     PatText = sr_par.ReadToEnd()
-
-                                    sr_par.Close()
-                                    sr_par.Dispose()
-                                    st_par.Close()
-                                    st_par.Dispose()
-                                    wc_par.Dispose()
                                 End Using
                             End Using
                         End Using

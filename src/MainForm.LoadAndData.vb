@@ -31,26 +31,21 @@ Partial Friend Class MainForm
             Try
                 Dim listData As String
                 Using wc As New System.Net.WebClient
-                wc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
-                wc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
-                Dim st As System.IO.Stream
-                ' Members with the "DataImportAll" flag get the full list file. Everyone else gets
-                ' the standard one.
-                If RegistryCom.GetCurrentUserRegistry(REG_USER_INFO, "DataImportAll", "0") = "1" Then
-                    ' The timestamp query string makes each request URL differ from one second to
-                    ' the next.
-                    st = wc.OpenRead(URL_KYOTEI_IMP_DATA & IMPORT_ALLDATA_LST & "?" & Format(Now, "yyyyMMddHHmmss"))
-                Else
-                    st = wc.OpenRead(URL_KYOTEI_IMP_DATA & IMPORT_DATA_LST & "?" & Format(Now, "yyyyMMddHHmmss"))
-                End If
-                Using sr As New System.IO.StreamReader(st)
-                listData = sr.ReadToEnd()
-                sr.Close()
-                sr.Dispose()
-                st.Close()
-                st.Dispose()
-                wc.Dispose()
-                End Using
+                    wc.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
+                    wc.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
+                    Dim st As System.IO.Stream
+                    ' Members with the "DataImportAll" flag get the full list file. Everyone else gets
+                    ' the standard one.
+                    If RegistryCom.GetCurrentUserRegistry(REG_USER_INFO, "DataImportAll", "0") = "1" Then
+                        ' The timestamp query string makes each request URL differ from one second to
+                        ' the next.
+                        st = wc.OpenRead(URL_KYOTEI_IMP_DATA & IMPORT_ALLDATA_LST & "?" & Format(Now, "yyyyMMddHHmmss"))
+                    Else
+                        st = wc.OpenRead(URL_KYOTEI_IMP_DATA & IMPORT_DATA_LST & "?" & Format(Now, "yyyyMMddHHmmss"))
+                    End If
+                    Using sr As New System.IO.StreamReader(st)
+                        listData = sr.ReadToEnd()
+                    End Using
                 End Using
                 ' An empty response also saves an empty string, so a previously stored list never
                 ' survives an empty download.

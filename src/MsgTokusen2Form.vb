@@ -15,21 +15,15 @@ Partial Class MsgTokusen2Form
         Try
 
             Using client As New System.Net.WebClient
-            client.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
-            client.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
-            Using st As System.IO.Stream = client.OpenRead(AppProgramAdmin.URL_MSG_TOKUSEN2)
-            Using sr As New System.IO.StreamReader(st, System.Text.Encoding.GetEncoding("UTF-8"))
-            Dim s As String = sr.ReadToEnd()
+                client.Headers.Add(WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_USER_AGENT_HEADERS_VALUE)
+                client.Headers.Add(WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_NAME, WebCtl.WEBCTL_CLIENT_CONTENT_TYPE_HEADERS_VALUE)
+                Using st As System.IO.Stream = client.OpenRead(AppProgramAdmin.URL_MSG_TOKUSEN2)
+                    Using sr As New System.IO.StreamReader(st, System.Text.Encoding.GetEncoding("UTF-8"))
+                        Dim s As String = sr.ReadToEnd()
 
-            txtMsgPay.Text = s
-
-            sr.Close()
-            sr.Dispose()
-            st.Close()
-            st.Dispose()
-            client.Dispose()
-            End Using
-            End Using
+                        txtMsgPay.Text = s
+                    End Using
+                End Using
             End Using
 
 
