@@ -454,6 +454,7 @@ Friend Class RaceBunsekiForm
     ''' </summary>
     Private Sub VScrollKaime_Scroll(eventSender As Object, eventArgs As ScrollEventArgs) Handles VScrollKaime.Scroll
         Try
+            VScrollKaime.Value = eventArgs.NewValue
             Call SetKaime()
         Catch ex As Exception
             Call Exception_Shori(ex)
@@ -1603,6 +1604,7 @@ Friend Class RaceBunsekiForm
     ''' </summary>
     Private Sub VScrollOdds_Scroll(sender As Object, e As ScrollEventArgs) Handles VScrollOdds.Scroll
         Try
+            VScrollOdds.Value = e.NewValue
             Call OddsSet()
         Catch ex As Exception
             Call Exception_Shori(ex)
