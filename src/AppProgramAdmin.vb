@@ -429,4 +429,22 @@ Module AppProgramAdmin
         End Try
     End Function
 
+    ''' <summary>ログイン情報の暗号化（シリアル番号と同じく CurrentUser の DPAPI、Base64 で保存）</summary>
+    Public Function EncryptLoginInfo(pText As String) As String
+        Return System.Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(
+            System.Text.Encoding.UTF8.GetBytes(pText), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>ログイン情報の復号。暗号化する前に保存された値はそのまま返す。</summary>
+    Public Function DecryptLoginInfo(pStored As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(
+                System.Convert.FromBase64String(pStored), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As System.Security.Cryptography.CryptographicException
+            Return pStored
+        Catch ex As System.FormatException
+            Return pStored
+        End Try
+    End Function
+
 End Module

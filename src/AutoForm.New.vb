@@ -441,9 +441,9 @@ Partial Friend Class AutoForm
             With Me._LoginInfo
                 ' Each login value is empty text when nothing is stored.
                 .kn = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "KanyushaNo", "")
-                .an = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", "")
-                .np = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-                .tp = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", "")
+                .an = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", ""))
+                .np = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+                .tp = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", ""))
             End With
             '開催日付範囲の日付を配列に格納する。
             Dim i As Integer

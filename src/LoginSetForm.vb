@@ -10,9 +10,9 @@ Friend Class LoginSetForm
 
             'レジストリーに保存
             AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "KanyushaNo", Trim(txtKanyushaNo.Text))
-            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", Trim(txtAnshoNo.Text))
-            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", Trim(txtNinsyoPassword.Text))
-            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", Trim(txtTohyoPassword.Text))
+            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", AppProgramAdmin.EncryptLoginInfo(Trim(txtAnshoNo.Text)))
+            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", AppProgramAdmin.EncryptLoginInfo(Trim(txtNinsyoPassword.Text)))
+            AppProgramAdmin.RegistryCom.SaveCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", AppProgramAdmin.EncryptLoginInfo(Trim(txtTohyoPassword.Text)))
 
             ' Reached only after all four writes succeed; if one throws, the dialog stays open and
             ' the values written before it remain saved.
@@ -36,9 +36,9 @@ Friend Class LoginSetForm
 
             'レジストリーから読み込み
             txtKanyushaNo.Text = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "KanyushaNo", "")
-            txtAnshoNo.Text = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", "")
-            txtNinsyoPassword.Text = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-            txtTohyoPassword.Text = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", "")
+            txtAnshoNo.Text = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "AnshoNo", ""))
+            txtNinsyoPassword.Text = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+            txtTohyoPassword.Text = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(AppProgramAdmin.REG_LOGIN_SUBKEY, "TohyoPassword", ""))
 
         Catch ex As Exception
             AppProgramAdmin.Exception_Shori(ex)

@@ -54,9 +54,9 @@ Friend Class NyuShukkinZandakaForm
             ' passed as an empty string.
             Dim loginInfo As BoatRaceCom.BoatRaceBet.LoginInfoStruct
             loginInfo.kn = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "KanyushaNo", "")
-            loginInfo.an = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", "")
-            loginInfo.np = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-            loginInfo.tp = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", "")
+            loginInfo.an = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", ""))
+            loginInfo.np = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+            loginInfo.tp = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", ""))
 
             ' 入金実行
             Dim nShuKin As Integer = cboNmoney.SelectedIndex + 1
@@ -183,9 +183,9 @@ Friend Class NyuShukkinZandakaForm
 
             Dim loginInfo As BoatRaceCom.BoatRaceBet.LoginInfoStruct
             loginInfo.kn = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "KanyushaNo", "")
-            loginInfo.an = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", "")
-            loginInfo.np = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-            loginInfo.tp = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", "")
+            loginInfo.an = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", ""))
+            loginInfo.np = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+            loginInfo.tp = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", ""))
 
             ' The figures are recorded only after a successful query, so a failed query never
             ' overwrites the stored figures.
@@ -220,9 +220,9 @@ Friend Class NyuShukkinZandakaForm
 
             Dim loginInfo As BoatRaceCom.BoatRaceBet.LoginInfoStruct
             loginInfo.kn = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "KanyushaNo", "")
-            loginInfo.an = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", "")
-            loginInfo.np = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-            loginInfo.tp = RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", "")
+            loginInfo.an = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", ""))
+            loginInfo.np = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+            loginInfo.tp = DecryptLoginInfo(RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", ""))
 
             ' 精算実行
             BoatRaceBet.SeisanShori(APP_TITLE, APP_NAME, loginInfo, Me)

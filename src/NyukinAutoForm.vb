@@ -113,9 +113,9 @@ Friend Class NyukinAutoForm
 
                     Dim tNinsyo As BoatRaceBet.LoginInfoStruct
                     tNinsyo.kn = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "KanyushaNo", "")
-                    tNinsyo.an = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", "")
-                    tNinsyo.np = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", "")
-                    tNinsyo.tp = AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", "")
+                    tNinsyo.an = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "AnshoNo", ""))
+                    tNinsyo.np = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "NinsyoPassword", ""))
+                    tNinsyo.tp = AppProgramAdmin.DecryptLoginInfo(AppProgramAdmin.RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, "TohyoPassword", ""))
 
                     ' Passes the same index + 1 that the label shows in thousands of yen.
                     AppProgramAdmin.BoatRaceBet.NyukinShori(APP_TITLE, APP_NAME, tNinsyo, Me, _NyukinIndex + 1)

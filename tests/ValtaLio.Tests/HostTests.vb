@@ -9,8 +9,12 @@ Public Class HostTests
         ResetAutoSettings()
     End Sub
 
+    ' Stored through the login screen, as a user does.
     Private Shared Sub Login(Optional anshoNo As String = "2222")
-        Settings(REG_LOGIN_SUBKEY, "KanyushaNo", "11111111", "AnshoNo", anshoNo, "NinsyoPassword", "np", "TohyoPassword", "tp")
+        Dim f As New LoginSetForm
+        f.Show()
+        f.txtKanyushaNo.Text = "11111111" : f.txtAnshoNo.Text = anshoNo : f.txtNinsyoPassword.Text = "np" : f.txtTohyoPassword.Text = "tp"
+        f.cmdSetei.PerformClick()
     End Sub
 
     <Fact>

@@ -37,6 +37,9 @@ Public Class KcommonTests
         f.txtTohyoPassword.Text = "tohyo-pw"
         f.cmdSetei.PerformClick()
         Assert.True(f.IsDisposed)
+        ' The PIN and the passwords are not stored as typed.
+        Dim stored = {"AnshoNo", "NinsyoPassword", "TohyoPassword"}.Select(Function(n) RegistryCom.GetCurrentUserRegistry(REG_LOGIN_SUBKEY, n, ""))
+        Assert.Empty(stored.Intersect({"4321", "ninsho-pw", "tohyo-pw"}))
         Using g As New LoginSetForm
             g.Show()
             Assert.Equal({"87654321", "4321", "ninsho-pw", "tohyo-pw"}, {g.txtKanyushaNo.Text, g.txtAnshoNo.Text, g.txtNinsyoPassword.Text, g.txtTohyoPassword.Text})
